@@ -300,6 +300,43 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' crc.data has one line per set in name.data order, holding OldRC(q) rom IDs for set q, so
+    ''' ReadOldData must run first.
+    ''' </summary>
+    Private Sub ReadOldCRC()
+        Dim Block1 As String = ""
+        For q = 1 To OldCount
+            If OldRC(q) > ORLimit Then ORLimit = OldRC(q)
+        Next
+        ReDim OldRom(OldCount, ORLimit)
+        FileOpen(1, OldDir & "\crc.data", OpenMode.Input)
+        For q = 1 To OldCount
+            For r = 1 To OldRC(q)
+                Input(1, OldRom(q, r))
+            Next
+            ' A set with no roms still has its line, holding one blank ID.
+            If OldRC(q) = 0 Then Input(1, Block1)
+        Next
+        FileClose()
+    End Sub
+
+    Private Sub ReadNewCRC()
+        Dim Block1 As String = ""
+        For q = 1 To NewCount
+            If NewRC(q) > NRLimit Then NRLimit = NewRC(q)
+        Next
+        ReDim NewRom(NewCount, NRLimit)
+        FileOpen(1, NewDir & "\crc.data", OpenMode.Input)
+        For q = 1 To NewCount
+            For r = 1 To NewRC(q)
+                Input(1, NewRom(q, r))
+            Next
+            If NewRC(q) = 0 Then Input(1, Block1)
+        Next
+        FileClose()
+    End Sub
+
+    ''' <summary>
     ''' A pair matches exactly only when the rom counts are equal and the IDs agree in the same
     ''' order. Sets with zero roms never match exactly.
     ''' </summary>

@@ -278,7 +278,7 @@ Partial Public Class Form1
             FileOpen(1, catfile, OpenMode.Input)
             ' NewFile keeps its leading backslash. "C:\old\sub\a.udat" becomes "\a.udat", so files
             ' from subfolders all land directly in NewDir.
-            NewFile = Mid(catfile, InStrRev(catfile, "\"))
+            NewFile = "\" & System.IO.Path.GetFileName(catfile)
             FileOpen(2, NewDir & NewFile, OpenMode.Output)
             ' reads from the old *.udat file
             For count1 = 1 To OldCount

@@ -7,7 +7,7 @@ Partial Public Class Form1
     Private Sub ddlUdat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ddlUdat1.SelectedIndexChanged, ddlUdat2.SelectedIndexChanged, ddlUdat2.EnabledChanged, ddlUdat3.EnabledChanged, ddlUdat3.SelectedIndexChanged
         'Don't open the file if another comboBox is the same
 
-        txtNewUdat.Text = ""
+        If sender.Text > "" Then txtNewUdat.Text = ""
 
         btnOpenUdat.Enabled = False
         ' Open is allowed only when file 1 is chosen, every enabled slot is chosen, and no two
@@ -68,11 +68,7 @@ Partial Public Class Form1
             btnFilter1.Enabled = True
             cmbCat1.Enabled = True
             My.Application.DoEvents()
-        Else
-            CleanUdat(1)
-        End If
-
-        If ddlUdat1.Text > "" Then 'Read first file
+        ElseIf ddlUdat1.Text > "" Then 'Read first file
             StatusBar.Text = "Reading file 1..." : My.Application.DoEvents()
             ReadUdat(ddlUdat1.Text, cmbCat1, 1)
             btnFilter1.Enabled = True
@@ -120,6 +116,36 @@ Partial Public Class Form1
         For n As Integer = 0 To udat.GetUpperBound(1)
             udat(pos, n) = ""
         Next
+    End Sub
+
+    'Read a udat file (relative to NewDir) into udat at position "pos", and its .list into the combo box
+    Sub ReadUdat(ByVal fileName As String, ByVal CBox As Object, ByVal pos As Integer)
+        Dim CBitem As String = ""
+
+        ' One row per game of name.data; the other positions keep their data.
+        ReDim Preserve udat(4, NewCount)
+        CleanUdat(pos)
+        udat(pos, 0) = fileName
+
+        ' A new file does not exist yet, so its games stay blank.
+        If System.IO.File.Exists(NewDir & "\" & fileName) Then
+            FileOpen(1, NewDir & "\" & fileName, OpenMode.Input)
+            For n As Integer = 1 To NewCount
+                Input(1, udat(pos, n))
+            Next
+            FileClose(1)
+        End If
+
+        CBox.Items.Clear()
+        fileName = NewDir & "\" & Microsoft.VisualBasic.Left(fileName, Len(fileName) - 5) & ".list"
+        If System.IO.File.Exists(fileName) Then
+            FileOpen(1, fileName, OpenMode.Input)
+            While Not EOF(1)
+                Input(1, CBitem)
+                CBox.Items.Add(CBitem)
+            End While
+            FileClose(1)
+        End If
     End Sub
 
     Public Sub BlankInfo()
@@ -504,6 +530,43 @@ Partial Public Class Form1
         btnBuild.Enabled = True
         StatusBar.Text = "Ready to build files" : My.Application.DoEvents()
 
+    End Sub
+
+    'Read the names, the four source files and their .list files for the builders
+    Private Sub GetBuildData(ByVal File1 As String, ByVal File2 As String, ByVal File3 As String, ByVal File4 As String)
+        Dim BuildFile() As String = {"", File1, File2, File3, File4}
+        Dim a, n As Integer
+
+        ReDim NewName(NewCount)
+        ReDim udat(4, NewCount)
+        ReDim ulist(4, 1)
+        FileOpen(1, NewDir & "\name.data", OpenMode.Input)
+        For n = 1 To NewCount
+            Input(1, NewName(n))
+        Next
+        FileClose()
+
+        For a = 1 To 4
+            StatusBar.Text = "Reading " & BuildFile(a) : My.Application.DoEvents()
+            FileOpen(1, NewDir & "\" & BuildFile(a), OpenMode.Input)
+            For n = 1 To NewCount
+                Input(1, udat(a, n))
+            Next
+            FileClose()
+
+            ' Makes the .list as the Edit data tab does when it is missing. Each row of ulist ends
+            ' at "---EOF---", so the rows can differ in length.
+            ListFileLoop(NewDir & "\" & BuildFile(a))
+            FileOpen(1, NewDir & "\" & Strings.Left(BuildFile(a), Len(BuildFile(a)) - 5) & ".list", OpenMode.Input)
+            n = 0
+            While Not EOF(1)
+                n += 1
+                If ulist.GetUpperBound(1) <= n Then ReDim Preserve ulist(4, n + 1)
+                Input(1, ulist(a, n))
+            End While
+            FileClose()
+            ulist(a, n + 1) = "---EOF---"
+        Next
     End Sub
 
     'Build output

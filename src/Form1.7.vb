@@ -9,7 +9,7 @@ Partial Public Class Form1
         ' clicks while the write is still running.
         My.Application.DoEvents()
         'write credits
-        FileOpen(1, BuildDir & "\Catver\credit.txt", OpenMode.Output)
+        FileOpen(1, BuildDir & "\catver\credit.txt", OpenMode.Output)
         PrintLine(1, "CatVer File (Catlist)")
         PrintLine(1, "MAME Version " & NewVer)
         PrintLine(1, "Date: " & Today)
@@ -17,7 +17,7 @@ Partial Public Class Form1
         PrintLine(1, "Created using " & Me.Text)
         FileClose()
         'write catver.ini
-        FileOpen(1, BuildDir & "\Catver\catver.ini", OpenMode.Output)
+        FileOpen(1, BuildDir & "\catver\catver.ini", OpenMode.Output)
         PrintLine(1, ";; Catver / " & Today & " / MAME " & NewVer & " / " & txtCreditee.Text & " ;;")
         PrintLine(1)
         PrintLine(1, "[Category]")
@@ -57,7 +57,7 @@ Partial Public Class Form1
         Dim i As Integer
 
         'write credits
-        FileOpen(1, BuildDir & "\Genrev\credit.txt", OpenMode.Output)
+        FileOpen(1, BuildDir & "\genrev\credit.txt", OpenMode.Output)
         PrintLine(1, "GenreV File (Catlist)")
         PrintLine(1, "MAME Version " & NewVer)
         PrintLine(1, "Date: " & Today)
@@ -65,7 +65,7 @@ Partial Public Class Form1
         PrintLine(1, "Created using " & Me.Text)
         FileClose()
         'write catver.ini
-        FileOpen(1, BuildDir & "\Genrev\catver.ini", OpenMode.Output)
+        FileOpen(1, BuildDir & "\genrev\catver.ini", OpenMode.Output)
         PrintLine(1, ";; GenreV / " & Today & " / MAME " & NewVer & " / " & txtCreditee.Text & " ;;")
         PrintLine(1)
         PrintLine(1, "[Category]")
@@ -222,7 +222,7 @@ Partial Public Class Form1
                 My.Application.DoEvents()
                 ' One file is written per non-empty category, named "+ <category>.ini". Games with
                 ' an empty category appear in no Deluxe32 file.
-                FileOpen(1, BuildDir & "\Deluxe32\+ " & ulist(1, i) & ".ini", OpenMode.Output)
+                FileOpen(1, BuildDir & "\deluxe32\+ " & ulist(1, i) & ".ini", OpenMode.Output)
                 PrintLine(1, "[FOLDER_SETTINGS]")
                 PrintLine(1, "RootFolderIcon = cust1.ico")
                 PrintLine(1, "SubFolderIcon = cust2.ico")
@@ -308,11 +308,11 @@ Partial Public Class Form1
         Dim f2 As New Form2
         f2.ShowDialog()
         Dim ChildNode As New TreeNode
-        f2.Close()
         ' A node must be selected before this runs.
         TreeView1.SelectedNode.Nodes.Add(ChildNode)
         ChildNode.Tag = ChildNode.Parent.Name
         ChildNode.Text = f2.cmbNodeText.Text
+        f2.Close()
         ' Node names build a backslash path from the root. For example, "Shooter" under the root
         ' is named "main\Shooter".
         ChildNode.Name = ChildNode.Parent.Name & "\" & ChildNode.Text
