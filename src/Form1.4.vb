@@ -314,7 +314,7 @@ Partial Public Class Form1
             For r = 1 To OldRC(q)
                 Input(1, OldRom(q, r))
             Next
-            ' A set with no roms still has its line, holding one blank ID.
+            ' A set with no roms still has its line, holding one unfilled ID.
             If OldRC(q) = 0 Then Input(1, Block1)
         Next
         FileClose()

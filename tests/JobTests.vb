@@ -156,14 +156,18 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub BuildWritesTheFourSets()
+    Public Sub BuildWaitsForItsChoicesThenWritesTheFourSets()
         Dim form As Form1 = TwoVersions()
         ReadIni(form, StandardIni)
         form.TabControl1.SelectedIndex = 5
-        SetField(form, "BuildDir", GetField(form, "TopDir") & "/out")
         form.ddlStandard1.SelectedItem = "category.udat"
+        Assert.Equal("Choose a folder to build files to", form.StatusBar.Text)
+        SetField(form, "BuildDir", GetField(form, "TopDir") & "/out")
         form.ddlStandard2.SelectedItem = "sub-cat.udat"
+        Assert.Equal("Select four source files", form.StatusBar.Text)
         form.ddlStandard3.SelectedItem = "mature.udat"
+        form.ddlStandard4.SelectedItem = "category.udat"
+        Assert.Equal({"Files must not be the same", False}, {form.StatusBar.Text, form.btnBuild.Enabled})
         form.ddlStandard4.SelectedItem = "version.udat"
         Assert.True(form.btnBuild.Enabled)
         Click(form, "btnBuild_Click")
@@ -174,23 +178,6 @@ Public Class JobTests
         Assert.Equal({"[FOLDER_SETTINGS]", "RootFolderIcon = cust1.ico", "SubFolderIcon = cust2.ico", "", "[Space *Mature*]", "rockets", "", "[Space]", "rocketsb"},
                      Lines(form, "out/deluxe32/+ Shooter.ini"))
         Assert.True(File.Exists(GetField(form, "TopDir") & "/out/genrev/catver.ini"))
-        form.Close()
-    End Sub
-
-    <Fact>
-    Public Sub BuildWaitsForAFolderAndFourDifferentFiles()
-        Dim form As Form1 = TwoVersions()
-        ReadIni(form, StandardIni)
-        form.TabControl1.SelectedIndex = 5
-        form.ddlStandard1.SelectedItem = "category.udat"
-        Assert.Equal("Choose a folder to build files to", form.StatusBar.Text)
-        SetField(form, "BuildDir", GetField(form, "TopDir") & "/out")
-        Run(form, "TestReadiness")
-        Assert.Equal("Select four source files", form.StatusBar.Text)
-        form.ddlStandard2.SelectedItem = "sub-cat.udat"
-        form.ddlStandard3.SelectedItem = "mature.udat"
-        form.ddlStandard4.SelectedItem = "category.udat"
-        Assert.Equal({"Files must not be the same", False}, {form.StatusBar.Text, form.btnBuild.Enabled})
         form.Close()
     End Sub
 
