@@ -299,39 +299,31 @@ Partial Public Class Form1
         NewName(0) = ""
     End Sub
 
-    ''' <summary>
-    ''' crc.data has one line per set in name.data order, holding OldRC(q) rom IDs for set q, so
-    ''' ReadOldData must run first.
-    ''' </summary>
     Private Sub ReadOldCRC()
-        Dim Block1 As String = ""
-        For q = 1 To OldCount
-            If OldRC(q) > ORLimit Then ORLimit = OldRC(q)
-        Next
-        ReDim OldRom(OldCount, ORLimit)
-        FileOpen(1, OldDir & "\crc.data", OpenMode.Input)
-        For q = 1 To OldCount
-            For r = 1 To OldRC(q)
-                Input(1, OldRom(q, r))
-            Next
-            ' A set with no roms still has its line, holding one unfilled ID.
-            If OldRC(q) = 0 Then Input(1, Block1)
-        Next
-        FileClose()
+        ReadCRC(OldDir, OldCount, OldRC, OldRom, ORLimit)
     End Sub
 
     Private Sub ReadNewCRC()
+        ReadCRC(NewDir, NewCount, NewRC, NewRom, NRLimit)
+    End Sub
+
+    ''' <summary>
+    ''' crc.data has one line per set in name.data order, holding RC(q) rom IDs for set q, so
+    ''' ReadOldData or ReadNewData must run first.
+    ''' </summary>
+    Private Sub ReadCRC(ByVal Dir As String, ByVal Count As Integer, ByVal RC() As Integer, ByRef Rom(,) As String, ByRef RLimit As Integer)
         Dim Block1 As String = ""
-        For q = 1 To NewCount
-            If NewRC(q) > NRLimit Then NRLimit = NewRC(q)
+        For q = 1 To Count
+            If RC(q) > RLimit Then RLimit = RC(q)
         Next
-        ReDim NewRom(NewCount, NRLimit)
-        FileOpen(1, NewDir & "\crc.data", OpenMode.Input)
-        For q = 1 To NewCount
-            For r = 1 To NewRC(q)
-                Input(1, NewRom(q, r))
+        ReDim Rom(Count, RLimit)
+        FileOpen(1, Dir & "\crc.data", OpenMode.Input)
+        For q = 1 To Count
+            For r = 1 To RC(q)
+                Input(1, Rom(q, r))
             Next
-            If NewRC(q) = 0 Then Input(1, Block1)
+            ' A set with no roms still has its line, holding one unfilled ID.
+            If RC(q) = 0 Then Input(1, Block1)
         Next
         FileClose()
     End Sub
