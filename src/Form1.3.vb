@@ -242,7 +242,7 @@ Partial Public Class Form1
             ' ScanData reads them. The quotes keep paths with spaces intact.
             Shell(Chr(34) & TopDir & "\batch.bat" & Chr(34), AppWinStyle.NormalFocus, True)
 
-            ScanData()
+            If Not ScanData() Then Exit Sub
 
             ReDim NewData(counter1, NDLimit) 'size new data array
             ReDim NewRom(counter1, NRLimit) 'size new rom array
@@ -294,7 +294,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub ScanData()
+    Private Function ScanData() As Boolean
 
         Dim CheckLine As String = ""
 
@@ -303,8 +303,8 @@ Partial Public Class Form1
         StatusBar.Text = "Reading..."
         Application.DoEvents()
 
-        ' The whole file is counted again until the last line read is exactly "</mame>". If
-        ' list.txt never ends with that line, this loop does not finish.
+        ' The whole file is counted once. If its last line is not exactly "</mame>", the list is
+        ' empty or cut short, so nothing is read from it.
         Do While CheckLine <> "</mame>"
             FileOpen(1, TopDir & "\list.txt", OpenMode.Input)
 
@@ -333,11 +333,14 @@ Partial Public Class Form1
             ReDim NewData(counter1, NDLimit) 'size new data array
             ReDim NewRom(counter1, NRLimit) 'size new rom array
 
-
+            If CheckLine <> "</mame>" Then
+                StatusBar.Text = "The game list from the executable is incomplete!"
+                Return False
+            End If
         Loop
         Application.DoEvents()
-
-    End Sub
+        Return True
+    End Function
 
     Public Function CompatRead() As String
         Dim temp As String = ""
@@ -345,9 +348,10 @@ Partial Public Class Form1
 
         FileOpen(99, TopDir & "\compat.txt", OpenMode.Input)
 
-        ' Lines are skipped until one starts with "M.A.M.E. v". LineInput throws at end of file if
-        ' compat.txt has no such line.
+        ' Lines are skipped until one starts with "M.A.M.E. v". Without such a line the version is
+        ' blank.
         Do While Microsoft.VisualBasic.Left(temp, 10) <> "M.A.M.E. v"
+            If EOF(99) Then FileClose(99) : Return ""
             temp = Trim(LineInput(99))
         Loop
 

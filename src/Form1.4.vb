@@ -368,11 +368,12 @@ Partial Public Class Form1
                         For f = 1 To OldRC(a)
                             For g = 1 To NewRC(b)
                                 If OldRom(a, f) = NewRom(b, g) Then
-                                    ' OldIsNew is Integer, so each step is rounded. With 3 old
-                                    ' roms all shared, the sum runs 33, 66, 99, not 100. With zero
-                                    ' old roms this loop does not run, so there is no division by
-                                    ' zero.
-                                    OldIsNew(a, b) = OldIsNew(a, b) + (100 / OldRC(a))
+                                    ' Each step is cut to a whole number and each old rom counts
+                                    ' once, so the roms give 100 at most. With 3 old roms all
+                                    ' shared, the sum runs 33, 66, 99. With zero old roms this
+                                    ' loop does not run, so there is no division by zero.
+                                    OldIsNew(a, b) = OldIsNew(a, b) + (100 \ OldRC(a))
+                                    Exit For
                                 End If
                             Next
                         Next
@@ -526,8 +527,8 @@ Partial Public Class Form1
             FileOpen(2, NewDir & "\version.udat", OpenMode.Output)
             For g = 1 To NewCount
                 ' An unmatched new set points at index 0, which is never read from the file, so it
-                ' gets NewVer. The test is numeric, so each line must parse as a number.
-                If OldUdat(OldIsNew(0, g)) > 0 Then
+                ' gets NewVer, as does a blank line.
+                If OldUdat(OldIsNew(0, g)) > "" Then
                     NewUdat(g) = OldUdat(OldIsNew(0, g))
                 Else
                     NewUdat(g) = NewVer

@@ -32,6 +32,10 @@ Partial Public Class Form1
                     txtBox.BackColor = Color.Tomato
                 Catch myerror2 As System.IO.DirectoryNotFoundException
                     txtBox.BackColor = Color.Tomato
+                Catch myerror6 As System.IO.PathTooLongException
+                    txtBox.BackColor = Color.Tomato
+                Catch myerror7 As System.NotSupportedException
+                    txtBox.BackColor = Color.Tomato
                 Finally
                     ' Closes all open files, including the probe file, before the delete.
                     FileClose()
@@ -40,6 +44,8 @@ Partial Public Class Form1
                     Catch myerror3 As System.ArgumentException
                     Catch myerror4 As System.IO.DirectoryNotFoundException
                     Catch myerror5 As System.IO.FileNotFoundException
+                    Catch myerror8 As System.IO.PathTooLongException
+                    Catch myerror9 As System.NotSupportedException
                     End Try
                 End Try
             End If
@@ -126,7 +132,7 @@ Partial Public Class Form1
                     ini1(counter1) = Trim(Strings.Left(IniRead(counter1), InStr(IniRead(counter1), "=", CompareMethod.Binary) - 1))
                     ini2(counter1) = Trim(Mid(IniRead(counter1), InStr(IniRead(counter1), "=", CompareMethod.Binary) + 1))
                     If chkSD.Checked Then
-                        If InStr(2, IniRead(counter1), "*", CompareMethod.Binary) > 0 Then ' ignore *n from the 2nd list name
+                        If InStr(ini2(counter1), "*", CompareMethod.Binary) > 0 Then ' ignore *n from the 2nd list name
                             ' Example: "game=Maze/2*7b" gives ini4 "7" (the text after '*' without
                             ' its last character), then ini3 "2" and ini2 "Maze".
                             ini4(counter1) = Trim(Mid(ini2(counter1), InStr(ini2(counter1), "*", CompareMethod.Binary) + 1))
@@ -134,7 +140,7 @@ Partial Public Class Form1
                             ini4(counter1) = Trim(Strings.Left(ini4(counter1), Len(ini4(counter1)) - 1))
                             ini2(counter1) = Trim(Strings.Left(ini2(counter1), InStr(ini2(counter1), "*", CompareMethod.Binary) - 1))
                         End If
-                        If InStr(2, IniRead(counter1), "/", CompareMethod.Binary) > 0 Then ' ignore /n from the 2nd list name
+                        If InStr(ini2(counter1), "/", CompareMethod.Binary) > 0 Then ' ignore /n from the 2nd list name
                             ini3(counter1) = Trim(Mid(ini2(counter1), InStr(ini2(counter1), "/", CompareMethod.Binary) + 1))
                             ini2(counter1) = Trim(Strings.Left(ini2(counter1), InStr(ini2(counter1), "/", CompareMethod.Binary) - 1))
                         End If
@@ -149,14 +155,14 @@ Partial Public Class Form1
         My.Application.DoEvents()
 
         ' counter1 now counts the valid entries. For a duplicate game name, the later entry's list
-        ' name is moved into ini5 of the first entry and the later entry is blanked. With three
-        ' duplicates, ini5 ends up holding the last one's list name.
+        ' name is moved into ini5 of the first entry and the later entry is blanked and skipped
+        ' after. With three duplicates, ini5 ends up holding the last one's list name.
         counter1 = counter1 - 1
         If counter1 > 1 Then
             Dim count1 As Integer
             Dim count2 As Integer
             For count1 = 1 To counter1 - 1
-                If ini1(count1) = "" Then Exit For
+                If ini1(count1) = "" Then Continue For
                 For count2 = count1 + 1 To counter1
                     If ini1(count2) = ini1(count1) Then
                         ini5(count1) = ini2(count2)
@@ -213,12 +219,10 @@ Partial Public Class Form1
                 StatusBar.Text = "Writing for " & count1
             End If
             My.Application.DoEvents()
-            ' counter1 is cut back to the first blanked name, and the cut lasts for the remaining
-            ' names. Entries after a blanked duplicate are not searched.
+            ' Blanked duplicates are skipped, and the entries after them are still searched.
             For count2 = 1 To counter1
                 If ini1(count2) = "" Then
-                    counter1 = count2 - 1
-                    Exit For
+                    Continue For
                 End If
                 If ini1(count2) = NewName(count1) Then
                     If ini2(count2) > "" Then
@@ -282,8 +286,9 @@ Partial Public Class Form1
             FileOpen(2, NewDir & NewFile, OpenMode.Output)
             ' reads from the old *.udat file
             For count1 = 1 To OldCount
-                ' Exactly OldCount values are read from each old file, whatever its length.
-                Input(1, ReadNewName(count1))
+                ' Up to OldCount values are read from each old file. A shorter file leaves the rest
+                ' blank.
+                If EOF(1) Then ReadNewName(count1) = "" Else Input(1, ReadNewName(count1))
             Next
             For count2 = 1 To NewCount
                 If OldIsNew(0, count2) > 0 Then

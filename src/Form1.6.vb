@@ -271,8 +271,8 @@ Partial Public Class Form1
     Private Sub PasteTool_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteTool.Click
         With CObj(cmnu2.SourceControl)
 
-            Dim iStart As Integer = Me.cmbCat1.SelectionStart
-            Dim iLength As Integer = Me.cmbCat1.SelectionLength
+            Dim iStart As Integer = .SelectionStart
+            Dim iLength As Integer = .SelectionLength
             ' Keeps the text before the selection, the clipboard text, and the text after it. Mid
             ' is 1-based, hence the +1. For example, "abcdef" with start 2 and length 2 gives "ab"
             ' + clipboard + "ef".

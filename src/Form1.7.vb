@@ -306,7 +306,7 @@ Partial Public Class Form1
 
     Private Sub cmnuAddFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuAddFolder.Click
         Dim f2 As New Form2
-        f2.ShowDialog()
+        If f2.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim ChildNode As New TreeNode
         ' A node must be selected before this runs.
         TreeView1.SelectedNode.Nodes.Add(ChildNode)

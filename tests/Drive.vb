@@ -57,7 +57,7 @@ Module Drive
         Run(form, "MoveNewToOld")
         Run(form, "BuildBatch")
         BatchShell.Shell(Chr(34) & GetField(form, "TopDir") & "\batch.bat" & Chr(34), AppWinStyle.NormalFocus, True)
-        Run(form, "ScanData")
+        If Not Run(form, "ScanData") Then Return
         Run(form, "ReadData")
         Run(form, "WriteData")
     End Sub

@@ -43,6 +43,11 @@ Public Class JobTests
         Assert.Equal({"""11111111"",""22222222""", """11111111"",""33333333""", """44444444"""}, Lines(form, "new/crc.data"))
         Assert.Equal("0.106", Lines(form, "new/ver.info")(1))
         Assert.Equal({"0.106", "3"}, {form.lblNewVer.Text, form.lblNewCount.Text})
+        ' A list cut short stops the run once it has been counted, with nothing read from it.
+        Dim list As String = File.ReadAllText(Stubs & "/list.xml")
+        GetData(form, list.Remove(list.IndexOf("<game name=""wheel""")))
+        Assert.Equal("The game list from the executable is incomplete!", form.StatusBar.Text)
+        Assert.False(File.Exists(GetField(form, "NewDir") & "/name.data"))
         form.Close()
     End Sub
 
@@ -81,6 +86,10 @@ Public Class JobTests
         Assert.Equal({"""Space""", """Space""", """"""}, Lines(form, "new/sub-cat.udat"))
         Assert.Equal({"""Mature""", """""", """"""}, Lines(form, "new/mature.udat"))
         Assert.Equal({"category.udat", "mature.udat", "sub-cat.udat", "version.udat"}, form.lbUdat.Items.Cast(Of String)().OrderBy(Function(name) name))
+        ' A game named twice in the first list: the games after it keep both their lists.
+        ReadIni(form, "rockets=Shooter" & vbLf & "rockets=Shooter" & vbLf & "wheel=Racing" & vbLf & "[VerAdded]" & vbLf & "rockets=.37b1" & vbLf & "wheel=.40")
+        Assert.Equal({"""Shooter""", """""", """Racing"""}, Lines(form, "new/category.udat"))
+        Assert.Equal({""".37b1""", """""", """.40"""}, Lines(form, "new/version.udat"))
         form.Close()
     End Sub
 
@@ -105,6 +114,9 @@ Public Class JobTests
         form.rbOldVer.Checked = True
         ReadIni(form, StandardIni.Replace("rocketsb", "rocketsa"))
         Run(form, "Compare")
+        ' Done compare carries the old version.udat's lines as read, version strings too; unmatched sets get the new version.
+        Click(form, "btnDoneCompare_Click")
+        Assert.Equal({"0.106", """.99""", "0.106"}, Lines(form, "new/version.udat"))
         Click(form, "btnReNew_Click")
         ' Only rocketsa was matched (as rocketsb), so rockets and wheel get blanks.
         Assert.Equal({"""""", """Shooter""", """"""}, Lines(form, "new/category.udat"))
@@ -135,6 +147,15 @@ Public Class JobTests
         Assert.Equal({"""Arcade""", """Arcade""", """Racing"""}, Lines(form, "new/category.udat"))
         Assert.Equal({"""Space""", """Space""", """"""}, Lines(form, "new/sub-cat.udat"))
         Assert.Equal({"""""", """Shooter"""}, Lines(form, "new/category.list"))
+        ' Paste through the context menu replaces the selection of the box it was opened on.
+        form.cmbCat1.Select(0, 0)
+        form.cmbCat2.Text = "Shoot 'em up"
+        form.cmbCat2.Select(0, 5)
+        Clipboard.SetText("Beat")
+        ' A right-click on the box hands it to the menu, under Mono through SetSourceControl.
+        form.cmnu2.GetType().GetMethod("SetSourceControl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.cmnu2, {form.cmbCat2})
+        form.PasteTool.PerformClick()
+        Assert.Equal("Beat 'em up", form.cmbCat2.Text)
         form.Close()
     End Sub
 
