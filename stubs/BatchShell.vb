@@ -1,7 +1,7 @@
-' Stand-in for the Windows command interpreter that runs batch.bat (Form1.3.vb, BtnGetData_Click).
-' The program's unqualified Shell call resolves to this Module before Interaction.Shell, which
-' cannot run a batch file under Mono. The batch lines run through /bin/sh with their backslashes
-' as slashes and without the CR that PrintLine puts before each line end.
+' Stand-in for the Windows command interpreter that runs batch.bat (Form1.LoadAndGetData.vb,
+' BtnGetData_Click). The program's unqualified Shell call resolves to this Module before
+' Interaction.Shell, which cannot run a batch file under Mono. The batch lines run through /bin/sh
+' with their backslashes as slashes and without the CR that PrintLine puts before each line end.
 Module BatchShell
 
     Public Function Shell(ByVal PathName As String, ByVal Style As AppWinStyle, ByVal Wait As Boolean) As Integer

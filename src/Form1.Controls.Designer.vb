@@ -1,5 +1,6 @@
 Partial Class Form1
     Inherits System.Windows.Forms.Form
+#Region " Windows Form Designer generated code " 'Form1
 
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
@@ -61,4 +62,6 @@ Partial Class Form1
     Friend WithEvents btnReNew As System.Windows.Forms.Button
     Friend WithEvents ddlUdat1 As System.Windows.Forms.ComboBox
     Friend WithEvents ddlGames As System.Windows.Forms.ComboBox
+
+#End Region
 End Class
