@@ -316,7 +316,7 @@ Partial Public Class Form1
         UpdateCurrentGameDataDisplay()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReplace.Click
+    Private Sub btnReplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReplace.Click
         ' Sized 0 to 3 so slots 1 to 3 match the udat rows; index 0 is unused.
         Dim src(3) As String
         Dim dst(3) As String

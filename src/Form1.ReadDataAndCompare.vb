@@ -543,7 +543,7 @@ Partial Public Class Form1
         FileClose()
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCatSingle.CheckedChanged, rbCatStandard.CheckedChanged
+    Private Sub rbCat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbCatSingle.CheckedChanged, rbCatStandard.CheckedChanged
         txtFile2.Visible = rbCatStandard.Checked
     End Sub
 

@@ -138,7 +138,7 @@ Public Class JobTests
         ' Replace all matches: rocketsb has the same tags as rockets, wheel has none.
         form.cmbCat1.Text = "Arcade"
         form.cmbCat2.Text = "Space"
-        Click(form, "Button1_Click")
+        Click(form, "btnReplace_Click")
         form.ddlGames.SelectedItem = "wheel"
         form.cmbCat1.Text = "Racing"
         form.cmbCat2.Text = ""
