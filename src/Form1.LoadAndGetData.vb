@@ -147,7 +147,7 @@ Partial Public Class Form1
                 My.Application.DoEvents()
                 If System.IO.File.Exists(NewDir & "\name.data") And System.IO.File.Exists(OldDir & "\name.data") Then
                     Me.Height = 385
-                    UdatSearch4()
+                    cmbMainFilterFill()
 
                 Else
                     TabControl1.SelectTab(0)

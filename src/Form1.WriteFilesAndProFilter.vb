@@ -262,7 +262,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub UdatSearch4()
+    Private Sub cmbMainFilterFill()
         'Second search for large list box
         cmbMainFilter.Items.Clear()
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(NewDir, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.udat")
