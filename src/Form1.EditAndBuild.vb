@@ -420,7 +420,7 @@ Partial Public Class Form1
 
     Sub saveUdat(ByVal uArrayPos As Integer, ByVal CBox As Object)
 
-        Dim siteFilename As String
+        Dim listFilename As String
         Dim i As Integer
 
         Dim CBitem As String
@@ -437,8 +437,8 @@ Partial Public Class Form1
             Next
 
             'LIST
-            siteFilename = Microsoft.VisualBasic.Left(udat(uArrayPos, 0), Len(udat(uArrayPos, 0)) - 5) & ".list"
-            FileOpen(2, NewDir & "\" & siteFilename, OpenMode.Output)
+            listFilename = Microsoft.VisualBasic.Left(udat(uArrayPos, 0), Len(udat(uArrayPos, 0)) - 5) & ".list"
+            FileOpen(2, NewDir & "\" & listFilename, OpenMode.Output)
 
             ' The combo's item list, including entries added through the context menu, becomes the
             ' .list file.
@@ -460,14 +460,14 @@ Partial Public Class Form1
 #Region " Read files to ddls "
 
     Sub ddlWriteFill()     'Fill all Standard's .data combo boxes
-        Dim a As New Collection
-        a.Add(ddlStandard1)
-        a.Add(ddlStandard2)
-        a.Add(ddlStandard3)
-        a.Add(ddlStandard4)
+        Dim boxes As New Collection
+        boxes.Add(ddlStandard1)
+        boxes.Add(ddlStandard2)
+        boxes.Add(ddlStandard3)
+        boxes.Add(ddlStandard4)
         Dim box As Object
         ' The folder is scanned again for each of the four boxes, so all four get the same list.
-        For Each box In a
+        For Each box In boxes
             box.Items.Clear()
 
             StatusBar.Text = "Looking for files..." : My.Application.DoEvents()

@@ -251,7 +251,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ReadOldData()
-        Dim Block1 As String = ""
+        Dim RomCount As String = ""
         'READ OLD DATA
         ReDim OldName(OldCount)
         ReDim OldDesc(OldCount)
@@ -264,8 +264,8 @@ Partial Public Class Form1
         For q = 1 To OldCount
             Input(1, OldName(q))
             Input(2, OldDesc(q))
-            Input(3, Block1)
-            OldRC(q) = Val(Block1)
+            Input(3, RomCount)
+            OldRC(q) = Val(RomCount)
             If q / 100 = Int(q / 100) Then
                 StatusBar.Text = "Reading old info: " & Str(q)
                 Application.DoEvents()
@@ -278,7 +278,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ReadNewData()
-        Dim Block1 As String = ""
+        Dim RomCount As String = ""
         ReDim NewName(NewCount)
         ReDim NewDesc(NewCount)
         ReDim NewRC(NewCount)
@@ -288,8 +288,8 @@ Partial Public Class Form1
         For q = 1 To NewCount
             Input(1, NewName(q))
             Input(2, NewDesc(q))
-            Input(3, Block1)
-            NewRC(q) = CInt(Block1)
+            Input(3, RomCount)
+            NewRC(q) = CInt(RomCount)
             If q / 100 = Int(q / 100) Then
                 StatusBar.Text = "Reading new info: " & Str(q)
                 Application.DoEvents()
@@ -312,7 +312,7 @@ Partial Public Class Form1
     ''' ReadOldData or ReadNewData must run first.
     ''' </summary>
     Private Sub ReadCRC(ByVal Dir As String, ByVal Count As Integer, ByVal RC() As Integer, ByRef Rom(,) As String, ByRef RLimit As Integer)
-        Dim Block1 As String = ""
+        Dim BlankID As String = ""
         For q = 1 To Count
             If RC(q) > RLimit Then RLimit = RC(q)
         Next
@@ -323,7 +323,7 @@ Partial Public Class Form1
                 Input(1, Rom(q, r))
             Next
             ' A set with no roms still has its line, holding one unfilled ID.
-            If RC(q) = 0 Then Input(1, Block1)
+            If RC(q) = 0 Then Input(1, BlankID)
         Next
         FileClose()
     End Sub

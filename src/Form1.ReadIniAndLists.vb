@@ -191,12 +191,11 @@ Partial Public Class Form1
 
         StatusBar.Text = "Getting name data"
         My.Application.DoEvents()
-        ' This local array hides the NewName field, which is left unchanged here.
-        Dim NewName(entries) As String
+        Dim GameName(entries) As String
         FileOpen(1, dDir & "\name.data", OpenMode.Input)
         Dim count1, count2, count3 As Integer
         For count1 = 1 To entries
-            Input(1, NewName(count1))
+            Input(1, GameName(count1))
         Next
         FileClose()
 
@@ -224,7 +223,7 @@ Partial Public Class Form1
                 If ini1(count2) = "" Then
                     Continue For
                 End If
-                If ini1(count2) = NewName(count1) Then
+                If ini1(count2) = GameName(count1) Then
                     If ini2(count2) > "" Then
                         WriteLine(1, ini2(count2))
                     Else
@@ -272,8 +271,7 @@ Partial Public Class Form1
     End Sub
     ' recreates the old version's *.udat files in the new version's folder
     Private Sub btnReNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReNew.Click
-        Dim ReadNewName() As String
-        ReDim ReadNewName(OldCount)
+        Dim OldUdat(OldCount) As String
         Dim count1, count2 As Integer
         Dim catfile As String
         Dim NewFile
@@ -288,14 +286,14 @@ Partial Public Class Form1
             For count1 = 1 To OldCount
                 ' Up to OldCount values are read from each old file. A shorter file leaves the rest
                 ' blank.
-                If EOF(1) Then ReadNewName(count1) = "" Else Input(1, ReadNewName(count1))
+                If EOF(1) Then OldUdat(count1) = "" Else Input(1, OldUdat(count1))
             Next
             For count2 = 1 To NewCount
                 If OldIsNew(0, count2) > 0 Then
                     ' OldIsNew(0, n) holds the old line number for new game n. A value of 0 or
                     ' less means the game has no old entry, so a blank line keeps the rows
                     ' aligned.
-                    WriteLine(2, ReadNewName(OldIsNew(0, count2)))
+                    WriteLine(2, OldUdat(OldIsNew(0, count2)))
                 Else
                     WriteLine(2, "")
                 End If
@@ -331,17 +329,17 @@ Partial Public Class Form1
             foundfile = Strings.Left(foundfile, Len(foundfile) - 5)
             FileOpen(2, foundfile & ".list", OpenMode.Output)
             ' Holds at most NewCount distinct values, since index 0 is unused.
-            Dim NewName(NewCount) As Object
+            Dim ListItem(NewCount) As Object
             Dim count1, count2 As Integer
             ' counter1 is shared with ReadIniFile, WriteUdatFile and cbGamesFill. Running this
             ' between ReadIniFile and WriteUdatFile would change how many entries are searched.
             counter1 = 1
             While Not EOF(1)
-                Input(1, NewName(counter1))
+                Input(1, ListItem(counter1))
                 ' A value is kept only if it differs from every value kept so far. counter1 is the
                 ' next free slot. Example: a, b, a, c gives the list a, b, c.
                 For count1 = 1 To counter1 - 1
-                    If NewName(counter1) = NewName(count1) Then
+                    If ListItem(counter1) = ListItem(count1) Then
                         Exit For
                     ElseIf count1 = counter1 - 1 Then
                         counter1 = counter1 + 1
@@ -353,7 +351,7 @@ Partial Public Class Form1
                 My.Application.DoEvents()
             End While
             For count2 = 1 To counter1 - 1
-                WriteLine(2, NewName(count2))
+                WriteLine(2, ListItem(count2))
                 My.Application.DoEvents()
             Next
             FileClose()
