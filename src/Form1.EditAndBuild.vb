@@ -300,9 +300,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnStoreTags_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStoreTags.Click
-        Dim n As Integer = 0
-
-        n = Array.IndexOf(NewName, Me.ddlGames.Text)
+        Dim n As Integer = Array.IndexOf(NewName, Me.ddlGames.Text)
         If (n >= 0) Then
             ' Stores only when udat has a row for this index. The combo texts are stored as typed,
             ' even if they are not in the list.
@@ -345,9 +343,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub UpdateCurrentGameDataDisplay()
-        Dim l As Integer = 0
-
-        l = Array.IndexOf(NewName, Me.ddlGames.Text)
+        Dim l As Integer = Array.IndexOf(NewName, Me.ddlGames.Text)
 
         ' When the selected name is not in NewName, the label and tag boxes keep their previous
         ' values.

@@ -231,7 +231,7 @@ Partial Public Class Form1
     Private Sub BtnGetData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnGetData.Click
         Dim result As Integer
 
-        result = MessageBox.Show(("This will:" & vbCr & "• Delete old data" & vbCr & "• Make recent data old" & vbCr & "• Get new data from the" & vbCr & "   .exe you just selected."), "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
+        result = MessageBox.Show("This will:" & vbCr & "• Delete old data" & vbCr & "• Make recent data old" & vbCr & "• Get new data from the" & vbCr & "   .exe you just selected.", "Are you sure?", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
         If result = DialogResult.OK Then
 
 
@@ -285,8 +285,8 @@ Partial Public Class Form1
 
         ' The "-?" output goes to compat.txt for CompatRead, and the XML game list goes to
         ' list.txt.
-        PrintLine(1, ("""" & MameFile & """ -? > """ & TopDir & "\compat.txt" & """"))
-        PrintLine(1, ("""" & MameFile & """ -listxml > """ & TopDir & "\list.txt" & """"))
+        PrintLine(1, """" & MameFile & """ -? > """ & TopDir & "\compat.txt" & """")
+        PrintLine(1, """" & MameFile & """ -listxml > """ & TopDir & "\list.txt" & """")
 
         FileClose(1)
 
@@ -356,7 +356,7 @@ Partial Public Class Form1
         Loop
 
         pos1 = InStr(temp, " ")
-        pos2 = InStr((pos1 + 1), temp, " ")
+        pos2 = InStr(pos1 + 1, temp, " ")
 
         ' Say the space after "M.A.M.E." is at 9 and the next space is at 14. Mid then takes 4
         ' characters from 11, skipping the "v" and picking up the trailing space, which Trim

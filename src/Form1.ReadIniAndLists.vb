@@ -104,8 +104,6 @@ Partial Public Class Form1
     ' reads *.ini and stuffs those values into a few arrays.
     ' if *.ini entry is the same add extra catlists?
     Private Sub ReadIniFile()
-        Dim dDir As String = OldDir
-
         StatusBar.Text = "Reading *.ini file"
         My.Application.DoEvents()
 
@@ -193,7 +191,7 @@ Partial Public Class Form1
         My.Application.DoEvents()
         Dim GameName(entries) As String
         FileOpen(1, dDir & "\name.data", OpenMode.Input)
-        Dim count1, count2, count3 As Integer
+        Dim count1, count2 As Integer
         For count1 = 1 To entries
             Input(1, GameName(count1))
         Next

@@ -191,15 +191,15 @@ Partial Public Class Form1
     Dim NewUnmatch() As String
     Dim OldMatching As Integer
     Dim NewMatching As Integer
-    Dim ControlType As String = ("")
+    Dim ControlType As String = ""
     ''' <summary>
     ''' These limits are per-form instance fields set at construction. Changing one here changes the
     ''' starting value for every new Form1.
     ''' </summary>
-    Dim NDLimit As Integer = (23)
-    Dim ODLimit As Integer = (23)
-    Dim NRLimit As Integer = (10)
-    Dim ORLimit As Integer = (10)
+    Dim NDLimit As Integer = 23
+    Dim ODLimit As Integer = 23
+    Dim NRLimit As Integer = 10
+    Dim ORLimit As Integer = 10
 #End Region
 
 End Class
