@@ -302,16 +302,16 @@ Partial Public Class Form1
     'looks for *.udat and *.data and creates list(s)
     Public Sub BuildListFiles()
         Dim UdatName As String
-        Dim ListPath As String
+        Dim DataName As String
 
         For Each UdatName In My.Computer.FileSystem.GetFiles(NewDir, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.udat")
             ListFileLoop(UdatName)
         Next
 
-        For Each ListPath In My.Computer.FileSystem.GetFiles(NewDir, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.data")
+        For Each DataName In My.Computer.FileSystem.GetFiles(NewDir, Microsoft.VisualBasic.FileIO.SearchOption.SearchAllSubDirectories, "*.data")
             ' Files ending in "crc.data" are skipped.
-            If Not Strings.Right(ListPath, 8) = "crc.data" Then
-                ListFileLoop(ListPath)
+            If Not Strings.Right(DataName, 8) = "crc.data" Then
+                ListFileLoop(DataName)
             End If
         Next
     End Sub
