@@ -305,39 +305,37 @@ Partial Public Class Form1
 
         ' The whole file is counted once. If its last line is not exactly "</mame>", the list is
         ' empty or cut short, so nothing is read from it.
-        Do While CheckLine <> "</mame>"
-            FileOpen(1, TopDir & "\list.txt", OpenMode.Input)
+        FileOpen(1, TopDir & "\list.txt", OpenMode.Input)
 
-            counter1 = 0
+        counter1 = 0
 
-            Do While Not EOF(1)
-                CheckLine = LineInput(1)
-                ' Each line containing "<game " counts as one game. The arrays are then sized from
-                ' this count, so ReadData must see the same file.
-                If InStr(CheckLine, "<game ") Then
-                    counter1 += 1
-                    ' This is true only for multiples of 100, so the status bar updates at 100,
-                    ' 200 and so on.
-                    If counter1 / 100 = Int(counter1 / 100) Then
-                        StatusBar.Text = "Reading " & counter1 & "+ games..."
-                        Application.DoEvents()
+        Do While Not EOF(1)
+            CheckLine = LineInput(1)
+            ' Each line containing "<game " counts as one game. The arrays are then sized from
+            ' this count, so ReadData must see the same file.
+            If InStr(CheckLine, "<game ") Then
+                counter1 += 1
+                ' This is true only for multiples of 100, so the status bar updates at 100,
+                ' 200 and so on.
+                If counter1 / 100 = Int(counter1 / 100) Then
+                    StatusBar.Text = "Reading " & counter1 & "+ games..."
+                    Application.DoEvents()
 
-                    End If
                 End If
-
-            Loop
-            FileClose(1)
-            NewCount = counter1
-
-            ' ReDim takes upper bounds, so this gives counter1 + 1 rows, indices 0 to counter1.
-            ReDim NewData(counter1, NDLimit) 'size new data array
-            ReDim NewRom(counter1, NRLimit) 'size new rom array
-
-            If CheckLine <> "</mame>" Then
-                StatusBar.Text = "The game list from the executable is incomplete!"
-                Return False
             End If
+
         Loop
+        FileClose(1)
+        NewCount = counter1
+
+        ' ReDim takes upper bounds, so this gives counter1 + 1 rows, indices 0 to counter1.
+        ReDim NewData(counter1, NDLimit) 'size new data array
+        ReDim NewRom(counter1, NRLimit) 'size new rom array
+
+        If CheckLine <> "</mame>" Then
+            StatusBar.Text = "The game list from the executable is incomplete!"
+            Return False
+        End If
         Application.DoEvents()
         Return True
     End Function
